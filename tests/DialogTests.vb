@@ -11,7 +11,7 @@ Public Class DialogTests
     End Class
 
     ' Shows the dialog and lets the timer fill the list.
-    Private Shared Function ShowDialogWith(ByVal ParamArray names As String()) As TestDialog
+    Private Shared Function OpenWith(ByVal ParamArray names As String()) As TestDialog
         Dim servers As New List(Of ServerInfo)
         For Each name As String In names
             servers.Add(New ServerInfo(name))
@@ -28,7 +28,7 @@ Public Class DialogTests
 
     <Fact>
     Public Sub OpeningListsEachServerWithTheIconAndPreselectsTheFirst()
-        Using dialog As TestDialog = ShowDialogWith("Alpha", "Beta")
+        Using dialog As TestDialog = OpenWith("Alpha", "Beta")
             Dim items As ListView.ListViewItemCollection = dialog.lstDzMgrServers.Items
             Assert.Equal(2, items.Count)
             Assert.Equal("Alpha", items(0).Text)
@@ -41,7 +41,7 @@ Public Class DialogTests
 
     <Fact>
     Public Sub OKReturnsTheSelectedServerAndCloses()
-        Using dialog As TestDialog = ShowDialogWith("Alpha", "Beta")
+        Using dialog As TestDialog = OpenWith("Alpha", "Beta")
             dialog.lstDzMgrServers.Items(1).Selected = True
             dialog.PressOK()
             Assert.Same(dialog.lstDzMgrServers.Items(1).Tag, dialog.SelectedServerInfo)
@@ -52,7 +52,7 @@ Public Class DialogTests
 
     <Fact>
     Public Sub OKWithoutASelectionKeepsTheDialogOpen()
-        Using dialog As TestDialog = ShowDialogWith()
+        Using dialog As TestDialog = OpenWith()
             dialog.PressOK()
             Assert.Null(dialog.SelectedServerInfo)
             Assert.True(dialog.Visible)
