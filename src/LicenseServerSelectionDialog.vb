@@ -2,7 +2,7 @@ Imports MelreRix.Windows.License.Client.UIAdapters.Base
 
 Public Class LicenseServerSelectionDialog
     Private _infos As New List(Of ServerInfo)
-    Private _selectedInfoFile As ServerInfo = Nothing
+    Private _selectedServerInfo As ServerInfo = Nothing
 
     Public Sub New()
         System.Threading.Thread.CurrentThread.CurrentUICulture = New System.Globalization.CultureInfo(System.Threading.Thread.CurrentThread.CurrentUICulture.Name)
@@ -19,7 +19,7 @@ Public Class LicenseServerSelectionDialog
     ''' </summary>
     Friend ReadOnly Property SelectedServerInfo() As ServerInfo
         Get
-            Return _selectedInfoFile
+            Return _selectedServerInfo
         End Get
     End Property
     Private Sub FillList()
@@ -41,7 +41,7 @@ Public Class LicenseServerSelectionDialog
         If lstDzMgrServers.SelectedItems.Count <> 1 Then
             Exit Sub
         End If
-        _selectedInfoFile = CType(lstDzMgrServers.SelectedItems(0).Tag, ServerInfo)
+        _selectedServerInfo = CType(lstDzMgrServers.SelectedItems(0).Tag, ServerInfo)
         Me.DialogResult = DialogResult.OK
         Me.Close()
     End Sub
